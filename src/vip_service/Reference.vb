@@ -192,4 +192,11 @@ Namespace vip_service
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub HelloWorldCompletedEventHandler(ByVal sender As Object, ByVal e As HelloWorldCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+    Public Delegate Sub ErrorCatcherCompletedEventHandler(ByVal sender As Object, ByVal e As ErrorCatcherCompletedEventArgs)
+    
 End Namespace
