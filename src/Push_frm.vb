@@ -187,6 +187,13 @@ Public Class Push_frm
             End If
         Next
 
+        ' Saved at once, as in ClearSettings: End skips save-on-exit.
+        If _logged = True Then
+            My.Settings.username = user
+            My.Settings.password = pass
+            My.Settings.Save()
+        End If
+
         Return _logged
     End Function
 
