@@ -420,15 +420,20 @@ Public Class Push_frm
             byteBuffer = New Byte(999) {}
 
             Try
+                ' The file's progress bar is set on the UI thread, like the list and the overall
+                ' bar: Mono's controls break when painted from two threads.
+                Me.Invoke(New MethodInvoker(Sub()
                 myProgress.Maximum = CInt(_mfileInfo.Length)
                 'retarded?  Yes it is, but it workz
                 myProgress.Value = 0
+                                            End Sub))
 
                 Do
                     bytesRead = fStream.Read(byteBuffer, 0, 1000)
                     requestStream.Write(byteBuffer, 0, bytesRead)
                     ' Keeps Value from passing Maximum. After 1,000 of 2,500 bytes the row shows
                     ' 40%.
+                    Me.Invoke(New MethodInvoker(Sub()
                     If CInt(myProgress.Value + bytesRead) <= myProgress.Maximum Then
 
                         myProgress.Value += bytesRead
@@ -442,6 +447,7 @@ Public Class Push_frm
                         myProgress.Value = myProgress.Maximum
                         Setstatus(_mfileInfo.FullName, "Uploading (100%)", 3, theFileViewer)
                     End If
+                                                End Sub))
 
                     Application.DoEvents()
                 Loop While bytesRead <> 0
