@@ -60,12 +60,23 @@ Public Class UploadTests
         Assert.True(SignIn(frm, StandIn.Password))
         frm.LoadGallerySelect()
 
-        Dim root As TreeNode = Assert.Single(CType(Field(frm, "_galSelect"), GallerySelect).myGalleries.Nodes.Cast(Of TreeNode)())
+        Dim galSelect As GallerySelect = Field(frm, "_galSelect")
+        Dim root As TreeNode = Assert.Single(galSelect.myGalleries.Nodes.Cast(Of TreeNode)())
         Assert.Equal("Jane Lens", root.Text)
         Assert.Equal(New String() {"Weddings", "Landscapes", "Best Of"}, root.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
         Assert.Equal(New Integer() {Push_frm.NodeType.Group, Push_frm.NodeType.Gallery, Push_frm.NodeType.Collection}, root.Nodes.Cast(Of TreeNode)().Select(Function(n) n.ImageIndex))
         Assert.Equal("Smith Wedding", root.Nodes(0).Nodes(0).Text)
         Assert.IsType(Of ZenApiv1.PhotoSet)(root.Nodes(0).Nodes(0).Tag)
+
+        ' The pick is read after the dialog has closed, as Push_frm_Load does.
+        Using dialogs As Dialogs = New Dialogs(Sub(open)
+                                                   galSelect.myGalleries.SelectedNode = root.Nodes(1)
+                                                   open.DialogResult = DialogResult.OK
+                                               End Sub)
+            Assert.Equal(DialogResult.OK, galSelect.ShowDialog())
+        End Using
+        Assert.Equal("Landscapes", galSelect.myGalleries.SelectedNode.Text)
+        Assert.Equal(120, DirectCast(galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet).Id)
     End Sub
 
     <Fact>
