@@ -86,7 +86,7 @@ Namespace PhotoService
             End If
 
             If op = "AuthenticatePlain" Then
-                Dim account As XmlElement = CType(_data.SelectSingleNode("/service/account[@loginName=$n]".Replace("$n", Quote(Arg(call_, "loginName")))), XmlElement)
+                Dim account As XmlElement = FindAccount(Arg(call_, "loginName"))
                 If account Is Nothing OrElse account.GetAttribute("password") <> Arg(call_, "password") Then
                     Fault(context, "Wrong login name or password")
                     Return
@@ -114,7 +114,7 @@ Namespace PhotoService
                                                     w.WriteElementString("StorageQuota", ApiNs, signedIn.GetAttribute("storageQuota"))
                                                 End Sub)
                 Case "LoadGroupHierarchy"
-                    Dim owner As XmlElement = CType(_data.SelectSingleNode("/service/account[@loginName=$n]".Replace("$n", Quote(Arg(call_, "loginName")))), XmlElement)
+                    Dim owner As XmlElement = FindAccount(Arg(call_, "loginName"))
                     If owner Is Nothing Then
                         Fault(context, "No such user")
                         Return
@@ -186,9 +186,12 @@ Namespace PhotoService
             Return Nothing
         End Function
 
+        Private Function FindAccount(ByVal loginName As String) As XmlElement
+            Return _data.SelectNodes("/service/account").OfType(Of XmlElement)().FirstOrDefault(Function(a) a.GetAttribute("loginName") = loginName)
+        End Function
+
         Private Shared Function FindSet(ByVal account As XmlElement, ByVal id As String) As XmlElement
-            Dim found As XmlNode = account.SelectSingleNode(".//*[(self::gallery or self::collection) and @id=" & Quote(id) & "]")
-            Return CType(found, XmlElement)
+            Return account.SelectNodes(".//gallery | .//collection").OfType(Of XmlElement)().FirstOrDefault(Function(e) e.GetAttribute("id") = id)
         End Function
 
         ''' <summary>
@@ -238,16 +241,6 @@ Namespace PhotoService
                 End If
             Next
             Return String.Empty
-        End Function
-
-        ''' <summary>
-        ''' An XPath string literal of any text.
-        ''' </summary>
-        Private Shared Function Quote(ByVal text As String) As String
-            If Not text.Contains("'") Then
-                Return "'" & text & "'"
-            End If
-            Return "concat('" & text.Replace("'", "', ""'"", '") & "')"
         End Function
 
         ''' <summary>
