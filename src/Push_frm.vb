@@ -186,6 +186,7 @@ Public Class Push_frm
                 loginForm.txt_password.Text = String.Empty
             End If
         Next
+        loginForm.Dispose()
 
         ' Saved at once, as in ClearSettings: End skips save-on-exit.
         If _logged = True Then
