@@ -141,6 +141,10 @@ Namespace PhotoService
             ' connection closed while it writes.
             Dim body As MemoryStream = New MemoryStream
             context.Request.InputStream.CopyTo(body)
+            If body.Length < context.Request.ContentLength64 Then
+                Reply(context, 400, "text/plain", "The image did not arrive whole")
+                Return
+            End If
             Dim signedIn As XmlElement = Account(context.Request)
             If signedIn Is Nothing Then
                 Reply(context, 401, "text/plain", "Not signed in")
