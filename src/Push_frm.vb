@@ -91,7 +91,7 @@ Public Class Push_frm
 
                     ' When StorageQuota equals Nothing, the size check is skipped entirely.
                     If anUS.StorageQuota <> Nothing Then
-                        Dim quota As Integer = Nothing
+                        Dim quota As Long = Nothing
 
                         ' Space left is quota minus bytes used minus 2. With a quota of 1,000,000
                         ' and 400,000 used, 599,998 remain, and a selection of that size or more
