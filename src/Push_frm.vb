@@ -108,20 +108,27 @@ Public Class Push_frm
 
                     If _galSelect.ShowDialog() = DialogResult.OK Then
                         Try
-                            ' Tag holds the element CreateGroupNode stored. Selecting a group node
-                            ' makes this cast throw, and the Catch shows a message.
+                            ' Tag holds the element CreateGroupNode stored. Selecting a group node,
+                            ' or none, makes this line throw, and the Catch shows a message and ends
+                            ' the process.
                             Dim sender2 As ZenApiv1.PhotoSet = DirectCast(_galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet)
                             _gallery = _client.LoadPhotoSet(sender2.Id)
                         Catch ex As Exception
                             MessageBox.Show("You must select a gallery to upload to.", "Select a Gallery", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            End
                         End Try
                     Else
                         ' A second chance to choose a gallery; declining or cancelling again ends
                         ' the process.
                         If MessageBox.Show("You must select a gallery to continue, would you like to select a gallery now?", "Gallery", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                             If _galSelect.ShowDialog() = DialogResult.OK Then
-                                Dim sender2 As ZenApiv1.PhotoSet = DirectCast(_galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet)
-                                _gallery = _client.LoadPhotoSet(sender2.Id)
+                                Try
+                                    Dim sender2 As ZenApiv1.PhotoSet = DirectCast(_galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet)
+                                    _gallery = _client.LoadPhotoSet(sender2.Id)
+                                Catch ex As Exception
+                                    MessageBox.Show("You must select a gallery to upload to.", "Select a Gallery", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                                    End
+                                End Try
                             Else
                                 End
                             End If
