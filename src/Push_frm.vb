@@ -228,7 +228,9 @@ Public Class Push_frm
             _rootNode.Expand()
             _galSelect.myGalleries.Nodes.Add(_rootNode)
         Catch ex As Exception
+            ' Without the tree there is no gallery to pick, so the process ends.
             MsgBox(ex.Message)
+            End
         End Try
     End Sub
 
