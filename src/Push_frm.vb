@@ -534,7 +534,7 @@ Public Class Push_frm
     Public Sub loopDir(ByVal dir As String)
         Dim di As New DirectoryInfo(dir)
         For Each fi As System.IO.FileSystemInfo In di.GetFileSystemInfos
-            If fi.Attributes = FileAttributes.Directory Then
+            If (fi.Attributes And FileAttributes.Directory) = FileAttributes.Directory Then
                 loopDir(fi.FullName)
             Else
                 If CheckExt(fi.Extension) = True Then
