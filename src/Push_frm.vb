@@ -422,7 +422,12 @@ Public Class Push_frm
 
             'write data
             request.ContentLength = buffer.Length
-            requestStream = request.GetRequestStream()
+            Try
+                requestStream = request.GetRequestStream()
+            Catch ex As Exception
+                fStream.Close()
+                Throw
+            End Try
             requestStream.WriteTimeout = -1
 
             ' The 1000-byte size must match the count passed to Read. For 2,500 bytes the reads
