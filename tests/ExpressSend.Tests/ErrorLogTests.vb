@@ -7,19 +7,13 @@ Public Class ErrorLogTests
     Private ReadOnly _log As ErrorReport
 
     ''' <summary>
-    ''' Runs UploadProcedure into a gallery over three listed files, two of them gone before the
-    ''' upload, and opens the log with its FileData as ViewLog_Click does.
+    ''' Runs UploadProcedure into a gallery over a folder of three files, two of them gone before
+    ''' the upload, and opens the log with its FileData as ViewLog_Click does.
     ''' </summary>
     Public Sub New()
         StandIn.Folder()
         Dim dir As String = Pictures("kept.jpg=50", "gone1.png=60", "gone2.gif=70")
-        Dim frm As Push_frm = New Push_frm
-        Dim handle As IntPtr = frm.Handle
-        Assert.True(frm.Login(StandIn.User, StandIn.Password))
-        SetField(frm, "_gallery", CType(Field(frm, "_client"), ZenMe.ZenClass).LoadPhotoSet(120))
-        Dim functions As functionHold = New functionHold
-        SetField(frm, "FileData", functions.BuildFileData(New String() {dir}))
-        functions.makeList(frm.theFileViewer, Field(frm, "FileData"), 4)
+        Dim frm As Push_frm = ReadyToSend(120, dir)
         File.Delete(Path.Combine(dir, "gone1.png"))
         File.Delete(Path.Combine(dir, "gone2.gif"))
 

@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports ExpressSend
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -25,7 +26,22 @@ Public Module StandIn
     End Function
 
     ''' <summary>
-    ''' A folder of new files, each of the given size; a name ending in "/" is a subfolder.
+    ''' A signed-in form set on a photo set, its file data and list built from the given file or
+    ''' folder, as Push_frm_Load leaves it.
+    ''' </summary>
+    Public Function ReadyToSend(ByVal setId As Integer, ByVal file As String) As Push_frm
+        Dim frm As Push_frm = New Push_frm
+        Dim handle As IntPtr = frm.Handle
+        Assert.True(frm.Login(User, Password))
+        SetField(frm, "_gallery", CType(Field(frm, "_client"), ZenMe.ZenClass).LoadPhotoSet(setId))
+        Dim functions As functionHold = New functionHold
+        SetField(frm, "FileData", functions.BuildFileData(New String() {file}))
+        functions.makeList(frm.theFileViewer, Field(frm, "FileData"), 4)
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' A folder of new files, each of the given size; a name with "/" lies in a subfolder.
     ''' </summary>
     Public Function Pictures(ByVal ParamArray files() As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "pictures-" & Guid.NewGuid().ToString("N"))

@@ -99,20 +99,6 @@ Public Class UploadTests
         Assert.Equal(4, list.Items(3).ImageIndex)
     End Sub
 
-    ''' <summary>
-    ''' A signed-in form set on a photo set, its list holding the given file, as Push_frm_Load
-    ''' leaves it.
-    ''' </summary>
-    Private Shared Function ReadyToSend(ByVal setId As Integer, ByVal file As String) As Push_frm
-        Dim frm As Push_frm = New Push_frm
-        Dim handle As IntPtr = frm.Handle
-        Assert.True(frm.Login(StandIn.User, StandIn.Password))
-        SetField(frm, "_gallery", CType(Field(frm, "_client"), ZenMe.ZenClass).LoadPhotoSet(setId))
-        Dim functions As functionHold = New functionHold
-        functions.makeList(frm.theFileViewer, functions.BuildFileData(New String() {file}), 4)
-        Return frm
-    End Function
-
     <Fact>
     Public Sub UploadStoresTheImageInTheGalleryAndCountsItsBytes()
         Dim file As String = Path.Combine(Pictures("up.jpg=2500"), "up.jpg")
