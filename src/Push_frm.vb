@@ -57,7 +57,7 @@ Public Class Push_frm
                     AddShortCuts()
                     End
                 Case "/uninstall"
-                    RmxShortCuts()
+                    RemoveShortCuts()
                     End
             End Select
 
@@ -650,7 +650,7 @@ Public Class Push_frm
     ''' <summary>
     ''' Removes every menu item this program registered.
     ''' </summary>
-    Public Sub RmxShortCuts()
+    Public Sub RemoveShortCuts()
         Dim AllMenus As ShellMenuItems = ShellMenu.AllMenuItems
         AllMenus.Clear()
         AllMenus.SaveChanges()

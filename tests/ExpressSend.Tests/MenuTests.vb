@@ -29,7 +29,7 @@ Public Class MenuTests
     Public Sub UninstallLeavesNoItem()
         Dim frm As Push_frm = New Push_frm
         frm.AddShortCuts()
-        frm.RmxShortCuts()
+        frm.RemoveShortCuts()
 
         Assert.Empty(Registered())
     End Sub
