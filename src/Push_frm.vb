@@ -85,18 +85,18 @@ Public Class Push_frm
                         End
                     End If
 
-                    Dim anUS As ZenApiv1.User = _client.LoadPrivateProfile()
+                    Dim profile As ZenApiv1.User = _client.LoadPrivateProfile()
 
-                    username = anUS.LoginName
+                    username = profile.LoginName
 
                     ' When StorageQuota equals Nothing, the size check is skipped entirely.
-                    If anUS.StorageQuota <> Nothing Then
+                    If profile.StorageQuota <> Nothing Then
                         Dim quota As Long = Nothing
 
                         ' Space left is quota minus bytes used minus 2. With a quota of 1,000,000
                         ' and 400,000 used, 599,998 remain, and a selection of that size or more
                         ' is refused.
-                        quota = anUS.StorageQuota - anUS.PhotoBytes - 2
+                        quota = profile.StorageQuota - profile.PhotoBytes - 2
 
                         If quota <= functions.totalFilesize Then
                             MessageBox.Show("Slight Problem.  Your selected files exceeds the amount of storage available for your account type at Zenfolio.com.  Click ""OK"" and select fewer files to continue.", "Files Too Large", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -111,8 +111,8 @@ Public Class Push_frm
                             ' Tag holds the element CreateGroupNode stored. Selecting a group node,
                             ' or none, makes this line throw, and the Catch shows a message and ends
                             ' the process.
-                            Dim sender2 As ZenApiv1.PhotoSet = DirectCast(_galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet)
-                            _gallery = _client.LoadPhotoSet(sender2.Id)
+                            Dim pickedSet As ZenApiv1.PhotoSet = DirectCast(_galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet)
+                            _gallery = _client.LoadPhotoSet(pickedSet.Id)
                         Catch ex As Exception
                             MessageBox.Show("You must select a gallery to upload to.", "Select a Gallery", MessageBoxButtons.OK, MessageBoxIcon.Information)
                             End
@@ -123,8 +123,8 @@ Public Class Push_frm
                         If MessageBox.Show("You must select a gallery to continue, would you like to select a gallery now?", "Gallery", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                             If _galSelect.ShowDialog() = DialogResult.OK Then
                                 Try
-                                    Dim sender2 As ZenApiv1.PhotoSet = DirectCast(_galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet)
-                                    _gallery = _client.LoadPhotoSet(sender2.Id)
+                                    Dim pickedSet As ZenApiv1.PhotoSet = DirectCast(_galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet)
+                                    _gallery = _client.LoadPhotoSet(pickedSet.Id)
                                 Catch ex As Exception
                                     MessageBox.Show("You must select a gallery to upload to.", "Select a Gallery", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                     End
@@ -217,14 +217,14 @@ Public Class Push_frm
 
     Public Sub LoadGallerySelect()
         Try
-            Dim up As ZenApiv1.User = _client.LoadPrivateProfile()
+            Dim profile As ZenApiv1.User = _client.LoadPrivateProfile()
             Dim _rootGroup As ZenApiv1.Group = _client.LoadGroupHierarchy(username)
             Dim _rootNode As TreeNode = CreateGroupNode(_rootGroup)
 
             _rootNode.ImageIndex = Int(NodeType.Root)
             _rootNode.SelectedImageIndex = _rootNode.ImageIndex
             ' The root shows the profile display name instead of the group title.
-            _rootNode.Text = up.DisplayName
+            _rootNode.Text = profile.DisplayName
             _rootNode.Expand()
             _galSelect.myGalleries.Nodes.Add(_rootNode)
         Catch ex As Exception
