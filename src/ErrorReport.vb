@@ -25,9 +25,7 @@ Public Class ErrorReport
     ''' Builds the report fresh on each call, so it uses whatever is in emailBox at that moment.
     ''' </summary>
     Public Function CreateErrorReport()
-        Dim errorText As String = String.Empty
-
-        errorText = "Error Report From Express Send For Zenfolio" & vbNewLine & vbNewLine
+        Dim errorText As String = "Error Report From Express Send For Zenfolio" & vbNewLine & vbNewLine
 
         ' An empty address is replaced by a prompt line rather than left out.
         If Len(emailBox.Text) > 0 Then

@@ -76,9 +76,7 @@ Public Class Push_frm
 
                     _authority = New Uri(_client.Url).GetLeftPart(UriPartial.Authority)
 
-                    Dim _Logged As Boolean = False
-
-                    _Logged = LogUserIn(username, password)
+                    Dim _Logged As Boolean = LogUserIn(username, password)
 
                     If _Logged = False Then
                         MessageBox.Show("You have not gotten your username or password right after 4 tries, the application is exiting.  Please retry this action later.", "Login Failure", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -91,12 +89,10 @@ Public Class Push_frm
 
                     ' When StorageQuota equals Nothing, the size check is skipped entirely.
                     If profile.StorageQuota <> Nothing Then
-                        Dim quota As Long = Nothing
-
                         ' Space left is quota minus bytes used minus 2. With a quota of 1,000,000
                         ' and 400,000 used, 599,998 remain, and a selection of that size or more
                         ' is refused.
-                        quota = profile.StorageQuota - profile.PhotoBytes - 2
+                        Dim quota As Long = profile.StorageQuota - profile.PhotoBytes - 2
 
                         If quota <= functions.totalFilesize Then
                             MessageBox.Show("Slight Problem.  Your selected files exceeds the amount of storage available for your account type at Zenfolio.com.  Click ""OK"" and select fewer files to continue.", "Files Too Large", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -206,9 +202,7 @@ Public Class Push_frm
     End Function
 
     Public Function Login(ByVal username As String, ByVal password As String) As Boolean
-        Dim _LoggedIn As Boolean = False
-        _LoggedIn = _client.Login(username, password)
-        Return _LoggedIn
+        Return _client.Login(username, password)
     End Function
 
 #End Region
@@ -221,7 +215,7 @@ Public Class Push_frm
             Dim _rootGroup As ZenApiv1.Group = _client.LoadGroupHierarchy(username)
             Dim _rootNode As TreeNode = CreateGroupNode(_rootGroup)
 
-            _rootNode.ImageIndex = Int(NodeType.Root)
+            _rootNode.ImageIndex = NodeType.Root
             _rootNode.SelectedImageIndex = _rootNode.ImageIndex
             ' The root shows the profile display name instead of the group title.
             _rootNode.Text = profile.DisplayName
@@ -265,9 +259,9 @@ Public Class Push_frm
             Dim photoSet As ZenApiv1.PhotoSet = _
                 TryCast(element, ZenApiv1.PhotoSet)
             If photoSet.Type = ZenApiv1.PhotoSetType.Gallery Then
-                rNode.ImageIndex = Int(NodeType.Gallery)
+                rNode.ImageIndex = NodeType.Gallery
             Else
-                rNode.ImageIndex = Int(NodeType.Collection)
+                rNode.ImageIndex = NodeType.Collection
             End If
         End If
 
@@ -400,8 +394,8 @@ Public Class Push_frm
                 request.Headers.Add("X-Zenfolio-Token", _client.Token)
                 request.ContentType = MimeType(_fileInfo)
                 request.UserAgent = "Express Send :: DordaBex Software"
-                ' -1 means no timeout, so a large upload is not cut off by the 100-second default.
-                request.Timeout = -1
+                ' No timeout, so a large upload is not cut off by the 100-second default.
+                request.Timeout = Timeout.Infinite
 
             Catch ex As Exception
                 Return "An error occurred while trying to create the image upload request.  This may be due to an issue with your installation of the dotNet Framework.  For more information related to this specific error you may visit: " & vbNewLine & "http://express.dordabex.com/help/101#-#-#" & ex.StackTrace.ToString & vbNewLine & vbNewLine & ex.Message.ToString
@@ -428,10 +422,10 @@ Public Class Push_frm
                 fStream.Close()
                 Throw
             End Try
-            requestStream.WriteTimeout = -1
+            requestStream.WriteTimeout = Timeout.Infinite
 
-            ' The 1000-byte size must match the count passed to Read. For 2,500 bytes the reads
-            ' return 1000, 1000, 500, then 0; the last pass writes nothing and ends the loop.
+            ' Each Read fills up to the whole 1000-byte buffer. For 2,500 bytes the reads return
+            ' 1000, 1000, 500, then 0; the last pass writes nothing and ends the loop.
             byteBuffer = New Byte(999) {}
 
             Try
@@ -444,18 +438,16 @@ Public Class Push_frm
                                             End Sub))
 
                 Do
-                    bytesRead = fStream.Read(byteBuffer, 0, 1000)
+                    bytesRead = fStream.Read(byteBuffer, 0, byteBuffer.Length)
                     requestStream.Write(byteBuffer, 0, bytesRead)
                     ' Keeps Value from passing Maximum. After 1,000 of 2,500 bytes the row shows
                     ' 40%.
                     Me.Invoke(New MethodInvoker(Sub()
-                    If CInt(myProgress.Value + bytesRead) <= myProgress.Maximum Then
+                    If myProgress.Value + bytesRead <= myProgress.Maximum Then
 
                         myProgress.Value += bytesRead
 
-                        Dim progress As Integer = 0
-
-                        progress = (myProgress.Value / myProgress.Maximum) * 100
+                        Dim progress As Integer = (myProgress.Value / myProgress.Maximum) * 100
 
                         Setstatus(_mfileInfo.FullName, "Uploading (" & progress & "%)", 3, theFileViewer)
                     Else
@@ -477,7 +469,7 @@ Public Class Push_frm
 
             ' An HTTP error status makes GetResponse throw, and the outer Catch turns that into an
             ' error string for the log.
-            Dim responseRes As WebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
+            Dim responseRes As WebResponse = request.GetResponse()
             Dim responseStream As TextReader = New StreamReader(responseRes.GetResponseStream())
             ResponseCode = responseStream.ReadToEnd()
             responseRes.Close()
