@@ -103,28 +103,13 @@ Public Class Push_frm
                     LoadGallerySelect()
 
                     If _galSelect.ShowDialog() = DialogResult.OK Then
-                        Try
-                            ' Tag holds the element CreateGroupNode stored. Selecting a group node,
-                            ' or none, makes this line throw, and the Catch shows a message and ends
-                            ' the process.
-                            Dim pickedSet As ZenApiv1.PhotoSet = DirectCast(_galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet)
-                            _gallery = _client.LoadPhotoSet(pickedSet.Id)
-                        Catch ex As Exception
-                            MessageBox.Show("You must select a gallery to upload to.", "Select a Gallery", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            End
-                        End Try
+                        LoadPickedGallery()
                     Else
                         ' A second chance to choose a gallery; declining or cancelling again ends
                         ' the process.
                         If MessageBox.Show("You must select a gallery to continue, would you like to select a gallery now?", "Gallery", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                             If _galSelect.ShowDialog() = DialogResult.OK Then
-                                Try
-                                    Dim pickedSet As ZenApiv1.PhotoSet = DirectCast(_galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet)
-                                    _gallery = _client.LoadPhotoSet(pickedSet.Id)
-                                Catch ex As Exception
-                                    MessageBox.Show("You must select a gallery to upload to.", "Select a Gallery", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                                    End
-                                End Try
+                                LoadPickedGallery()
                             Else
                                 End
                             End If
@@ -224,6 +209,21 @@ Public Class Push_frm
         Catch ex As Exception
             ' Without the tree there is no gallery to pick, so the process ends.
             MsgBox(ex.Message)
+            End
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Loads the photo set picked in the gallery dialog. Tag holds the element CreateGroupNode
+    ''' stored; a group node, or none, makes the cast throw, and the Catch shows a message and ends
+    ''' the process.
+    ''' </summary>
+    Private Sub LoadPickedGallery()
+        Try
+            Dim pickedSet As ZenApiv1.PhotoSet = DirectCast(_galSelect.myGalleries.SelectedNode.Tag, ZenApiv1.PhotoSet)
+            _gallery = _client.LoadPhotoSet(pickedSet.Id)
+        Catch ex As Exception
+            MessageBox.Show("You must select a gallery to upload to.", "Select a Gallery", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End
         End Try
     End Sub
